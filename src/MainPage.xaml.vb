@@ -27,8 +27,7 @@ Public NotInheritable Class MainPage
             Sub(mySender As Object, myArgs As Windows.UI.Xaml.Input.TappedRoutedEventArgs)
                 ' Every handler shares the one MyTap variable, which holds the element count after
                 ' the loop, so the tapped image's own Tag gives the index.
-                MyTap = DirectCast(mySender, Image).Tag
-                myFrame.Navigate(GetType(ImageShowPage), MyTap)
+                myFrame.Navigate(GetType(ImageShowPage), DirectCast(mySender, Image).Tag)
             End Sub
         Next
     End Sub
